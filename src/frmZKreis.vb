@@ -14,9 +14,6 @@ Public Class frmZKreis
 
     Private Sub frmZKreis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        'Breite und Höhe des Form- Fensters
-        Me.Size = New Size(356, 385)
-
         'Speichern- Schalter deaktivieren
         btnSpeichern.Enabled = False
 
