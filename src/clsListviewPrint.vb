@@ -9,6 +9,7 @@ Public Class clsListviewPrint
     Dim sTitel As String
     Dim druckFont As Font
     Dim zeile As Integer
+    Dim faktor As Single
 
     Public Copies As Integer = 1
     Public Preview As Boolean
@@ -50,10 +51,16 @@ Public Class clsListviewPrint
     End Sub
 
     Private Sub DruckSeite(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-        'In Punkten zeichnen: Mono setzt Text in 1/100 Zoll sonst nicht an die Stelle der Linien
+        'Mono setzt Text nur in den Einheiten des Geräts an die Stelle der Linien: beim Drucken
+        'in Punkten, in der Vorschau in 1/100 Zoll
         Dim g As Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Point
-        Dim r As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        faktor = 1
+        If Not Preview Then
+            g.PageUnit = GraphicsUnit.Point
+            faktor = 0.72F
+        End If
+        Dim m As Rectangle = e.MarginBounds
+        Dim r As New RectangleF(m.Left * faktor, m.Top * faktor, m.Width * faktor, m.Height * faktor)
         Dim hoehe As Single = druckFont.GetHeight(g) + 3
         Dim breite As Single = 0
         For i As Integer = 0 To lv.Columns.Count - 1
@@ -111,10 +118,10 @@ Public Class clsListviewPrint
     End Sub
 
     ''' <summary>
-    ''' Column width of the ListView in points (its pixels at 96 dpi).
+    ''' Column width of the ListView (its pixels at 96 dpi) in the page's units.
     ''' </summary>
     Private Function Spaltenbreite(ByVal i As Integer) As Single
-        Return lv.Columns(i).Width * 0.75F
+        Return lv.Columns(i).Width * 100 / 96 * faktor
     End Function
 
 End Class

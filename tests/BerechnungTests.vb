@@ -80,6 +80,8 @@ Public Class BerechnungTests
             Dim job As String = New StreamReader(s).ReadToEnd()
             StringAssert.StartsWith("%!PS", job)
             StringAssert.Contains("%%Pages: 1", job)
+            Dim box() As String = job.Split({"%%BoundingBox: "}, StringSplitOptions.None)(1).Split({" "c, ControlChars.Lf}, 5)
+            Assert.Greater(CInt(box(3)) - CInt(box(1)), 23 * 10, "height of the printed table in points")
         End Using
         Dim title As String = Nothing
         Answer(Sub() frm.btnPrint.PerformClick(),
