@@ -55,7 +55,7 @@ Public Class clsListviewPrint
         'in Punkten, in der Vorschau in 1/100 Zoll
         Dim g As Graphics = e.Graphics
         faktor = 1
-        If Not Preview Then
+        If Not CType(sender, PrintDocument).PrintController.IsPreview Then
             g.PageUnit = GraphicsUnit.Point
             faktor = 0.72F
         End If

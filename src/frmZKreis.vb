@@ -227,7 +227,7 @@ Public Class frmZKreis
 
                 End With
 
-                LoadXML_1("FormateDigital.xml")
+                LoadXML_1(If(rbAnalog.Checked, "FormateAnalog.xml", "FormateDigital.xml"))
 
             Case 2
 

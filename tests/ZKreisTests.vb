@@ -43,6 +43,8 @@ Public Class ZKreisTests
         frm.rbAnalog.Checked = True
         Pump()
         Assert.AreEqual(8, frm.lvFormat.Items.Count)
+        frm.TabControl1.SelectedIndex = 0
+        frm.TabControl1.SelectedIndex = 1
         Assert.AreEqual("Mittelformat 6 x 6", frm.lvFormat.Items(4).Text)
     End Sub
 
