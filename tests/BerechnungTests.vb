@@ -70,6 +70,8 @@ Public Class BerechnungTests
         frm.TabControl1.SelectedIndex = 1
         Dim size As Long = New FileInfo(Drucker).Length
         Answer(Sub() frm.btnPrint.PerformClick(), Sub(f) CType(f, frmPrintStart).btnAbbrechen.PerformClick())
+        Threading.Thread.Sleep(2000)
+        Assert.AreEqual(size, New FileInfo(Drucker).Length, "printed although cancelled")
         Answer(Sub() frm.btnPrint.PerformClick(), Sub(f) CType(f, frmPrintStart).btnDrucken.PerformClick())
         Dim t As Date = Now.AddSeconds(20)
         Do While New FileInfo(Drucker).Length = size And Now < t
