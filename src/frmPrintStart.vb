@@ -2,11 +2,6 @@ Imports System.Drawing.Printing
 
 Public Class frmPrintStart
 
-    Dim mPrinterName As String
-    Dim mCopies As Integer = 1
-    Dim mPreview As Boolean
-    Dim mCancel As Boolean = True
-
     Public Property FormularName() As String
         Get
             Return Me.Text
@@ -19,46 +14,23 @@ Public Class frmPrintStart
     ''' <summary>
     ''' Nothing preselects the default printer.
     ''' </summary>
-    Public Property PrinterName() As String
-        Get
-            Return mPrinterName
-        End Get
-        Set(ByVal value As String)
-            mPrinterName = value
-        End Set
-    End Property
-
-    Public Property Copies() As Integer
-        Get
-            Return mCopies
-        End Get
-        Set(ByVal value As Integer)
-            mCopies = value
-        End Set
-    End Property
-
-    Public Property Preview() As Boolean
-        Get
-            Return mPreview
-        End Get
-        Set(ByVal value As Boolean)
-            mPreview = value
-        End Set
-    End Property
+    Public Property PrinterName As String
+    Public Property Copies As Integer = 1
+    Public Property Preview As Boolean
 
     ''' <summary>
-    ''' True until the user confirms with "Drucken"; closing the window counts as cancelling.
+    ''' True unless the user confirmed with "Drucken"; closing the window counts as cancelling.
     ''' </summary>
     Public ReadOnly Property Cancel() As Boolean
         Get
-            Return mCancel
+            Return Me.DialogResult <> DialogResult.OK
         End Get
     End Property
 
     Private Sub frmPrintStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Installierte Drucker einlesen und den gewünschten bzw. den Standarddrucker vorwählen
-        Dim sDrucker As String = mPrinterName
+        Dim sDrucker As String = PrinterName
         If sDrucker Is Nothing Then sDrucker = New PrinterSettings().PrinterName
         For Each s As String In PrinterSettings.InstalledPrinters
             cboDrucker.Items.Add(s)
@@ -66,25 +38,22 @@ Public Class frmPrintStart
         cboDrucker.SelectedItem = sDrucker
         If cboDrucker.SelectedIndex = -1 And cboDrucker.Items.Count > 0 Then cboDrucker.SelectedIndex = 0
 
-        nudKopien.Value = Math.Max(1, mCopies)
-        chkVorschau.Checked = mPreview
-        mCancel = True
+        nudKopien.Value = Math.Max(1, Copies)
+        chkVorschau.Checked = Preview
 
     End Sub
 
     Private Sub btnDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrucken.Click
 
-        mPrinterName = CStr(cboDrucker.SelectedItem)
-        mCopies = CInt(nudKopien.Value)
-        mPreview = chkVorschau.Checked
-        mCancel = False
-        Me.Close()
+        PrinterName = CStr(cboDrucker.SelectedItem)
+        Copies = CInt(nudKopien.Value)
+        Preview = chkVorschau.Checked
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
     Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
 
-        mCancel = True
         Me.Close()
 
     End Sub

@@ -27,7 +27,7 @@ Public Class NumValueInput
     Public Property NumValue As Double
         Get
             Dim value As Double
-            If Not Double.TryParse(Text.Trim(), value) Then Return 0
+            If Not Lesen(value) Then Return 0
             If CalculateExact Then Return value
             Return Math.Round(value, Decimale, MidpointRounding.AwayFromZero)
         End Get
@@ -48,7 +48,7 @@ Public Class NumValueInput
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         Dim value As Double
-        If Not Double.TryParse(Text.Trim(), value) Then
+        If Not Lesen(value) Then
             ForeColor = ErrorColor
         ElseIf value < 0 Then
             ForeColor = NegativColor
@@ -64,7 +64,7 @@ Public Class NumValueInput
     Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
         Dim value As Double
         Dim msg As String = Nothing
-        If Not Double.TryParse(Text.Trim(), value) Then
+        If Not Lesen(value) Then
             msg = ErrorMsg
         ElseIf NegativValue And value < 0 Then
             msg = ErrorNegativMsg
@@ -80,4 +80,11 @@ Public Class NumValueInput
         End If
         MyBase.OnValidating(e)
     End Sub
+
+    ''' <summary>
+    ''' Reads the box's Text as a number in the current culture; False when it is none.
+    ''' </summary>
+    Private Function Lesen(ByRef value As Double) As Boolean
+        Return Double.TryParse(Text.Trim(), value)
+    End Function
 End Class
