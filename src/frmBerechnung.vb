@@ -157,6 +157,11 @@ Public Class frmBerechnung
 			Me.lblOptBlende.Text = "● Optimale Blende " + FormatNumber(CStr(OptBlende), 1) + " (nicht größer)"
 			Me.lblVerlaengerungsfaktor.Text = "● Der Verlängerungsfaktor für die Belichtungskorrektur beträgt " + _
 											   FormatNumber(CStr(Exponent), 2)
+			' Mono maps a label that first gets its text here below PicBox, although it comes
+			' before it in the z-order; BringToFront puts it on top of the picture on the screen.
+			For Each lbl As Label In New Label() {lblNpkt, lblFpkt, lblTiefenschaerfe, lblAuszug, lblBildweite, lblEntfernungseinstellung}
+				lbl.BringToFront()
+			Next
 		End If
 
 		'Blitz-Leitzahl
