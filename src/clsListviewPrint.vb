@@ -10,6 +10,7 @@ Public Class clsListviewPrint
     Dim druckFont As Font
     Dim zeile As Integer
     Dim faktor As Single
+    Dim breiten() As Single
 
     Public Copies As Integer = 1
     Public Preview As Boolean
@@ -63,8 +64,10 @@ Public Class clsListviewPrint
         Dim r As New RectangleF(m.Left * faktor, m.Top * faktor, m.Width * faktor, m.Height * faktor)
         Dim hoehe As Single = druckFont.GetHeight(g) + 3
         Dim breite As Single = 0
+        ReDim breiten(lv.Columns.Count - 1)
         For i As Integer = 0 To lv.Columns.Count - 1
-            breite += Spaltenbreite(i)
+            breiten(i) = Spaltenbreite(g, i)
+            breite += breiten(i)
         Next
 
         Dim x As Single = r.Left
@@ -111,17 +114,27 @@ Public Class clsListviewPrint
                     Case Else
                         sf.Alignment = StringAlignment.Near
                 End Select
-                g.DrawString(texte(i), f, Brushes.Black, New RectangleF(x, y, Spaltenbreite(i), hoehe), sf)
+                g.DrawString(texte(i), f, Brushes.Black, New RectangleF(x, y, breiten(i), hoehe), sf)
             End Using
-            x += Spaltenbreite(i)
+            x += breiten(i)
         Next
     End Sub
 
     ''' <summary>
-    ''' Column width of the ListView (its pixels at 96 dpi) in the page's units.
+    ''' Column width of the ListView (its pixels at 96 dpi) in the page's units, or the widest text
+    ''' of the column in the print font and a digit's space where that is wider, so that no text is
+    ''' cut.
     ''' </summary>
-    Private Function Spaltenbreite(ByVal i As Integer) As Single
-        Return lv.Columns(i).Width * 100 / 96 * faktor
+    Private Function Spaltenbreite(ByVal g As Graphics, ByVal i As Integer) As Single
+        Dim w As Single = lv.Columns(i).Width * 100 / 96 * faktor
+        Dim abstand As Single = g.MeasureString("0", druckFont).Width
+        Using kopfFont As New Font(druckFont, FontStyle.Bold)
+            w = Math.Max(w, g.MeasureString(lv.Columns(i).Text, kopfFont).Width + abstand)
+        End Using
+        For Each it As ListViewItem In lv.Items
+            If i < it.SubItems.Count Then w = Math.Max(w, g.MeasureString(it.SubItems(i).Text, druckFont).Width + abstand)
+        Next
+        Return w
     End Function
 
 End Class

@@ -84,6 +84,15 @@ Public Class BerechnungTests
             StringAssert.Contains("%%Pages: 1", job)
             Dim box() As String = job.Split({"%%BoundingBox: "}, StringSplitOptions.None)(1).Split({" "c, ControlChars.Lf}, 5)
             Assert.Greater(CInt(box(3)) - CInt(box(1)), 23 * 10, "height of the printed table in points")
+            'the job's text as ghostscript reads it: the headers and each row whole, one line each
+            Dim ps As String = Path.Combine(Path.GetTempPath(), "photocalc-job.ps")
+            IO.File.WriteAllText(ps, job)
+            Dim gs As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("gs", "-q -dBATCH -dNOPAUSE -sDEVICE=txtwrite -sOutputFile=- " & ps) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+            Dim lines As List(Of String) = gs.StandardOutput.ReadToEnd().Split(ControlChars.Lf).Select(Function(l) Text.RegularExpressions.Regex.Replace(l.Trim(), "\s+", " ")).ToList()
+            CollectionAssert.Contains(lines, String.Join(" ", frm.ListView1.Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text)))
+            For i As Integer = 0 To 22
+                CollectionAssert.Contains(lines, String.Join(" ", Row(i)))
+            Next
         End Using
         Dim title As String = Nothing
         Answer(Sub() frm.btnPrint.PerformClick(),
