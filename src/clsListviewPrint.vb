@@ -123,10 +123,11 @@ Public Class clsListviewPrint
     ''' <summary>
     ''' Column width of the ListView (its pixels at 96 dpi) in the page's units, or the widest text
     ''' of the column in the print font and a digit's space where that is wider, so that no text is
-    ''' cut.
+    ''' cut. The last column fills the rest of the ListView on the screen, so only its texts count.
     ''' </summary>
     Private Function Spaltenbreite(ByVal g As Graphics, ByVal i As Integer) As Single
-        Dim w As Single = lv.Columns(i).Width * 100 / 96 * faktor
+        Dim w As Single = 0
+        If i < lv.Columns.Count - 1 Then w = lv.Columns(i).Width * 100 / 96 * faktor
         Dim abstand As Single = g.MeasureString("0", druckFont).Width
         Using kopfFont As New Font(druckFont, FontStyle.Bold)
             w = Math.Max(w, g.MeasureString(lv.Columns(i).Text, kopfFont).Width + abstand)

@@ -216,6 +216,8 @@ Public Class frmBerechnung
 			Npkt.Add(k(i), Tiefe)
 
 		Next
+		' Each column as wide as its widest header or cell text, the last one to the rest of the view.
+		Me.ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
 	End Sub
 	'Tabelle speichern
 	Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
