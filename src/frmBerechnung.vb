@@ -78,8 +78,8 @@ Public Class frmBerechnung
 				End If
 			Case 2
 				If nviGegenstandsweite.NumValue > 0 And nviBrennweite.NumValue > 0 Then
-					' The chart plots Npkt as it was filled by the last Berechnung run; nothing is
-					' recomputed here.
+					' The table and with it Npkt are computed afresh from the inputs before the chart is drawn.
+					Berechnung()
 					CreateGraph(Me.ZG1)
 				End If
 		End Select
@@ -124,9 +124,9 @@ Public Class frmBerechnung
 				Tiefe = Fern - Nah
 			End If
 			' Hyperfocal distance converted to metres. Example: b=50, F=8, z=0.03 gives
-			' 50*51/0.24=10625 mm, shown as 10.63 m. Half of it is shown as the start of the range
+			' 2500/0.24+50≈10467 mm, shown as 10.47 m. Half of it is shown as the start of the range
 			' that is sharp to infinity.
-			h = b * (1 + b) / (F * fehler) / 1000
+			h = (b ^ 2 / (F * fehler) + b) / 1000
 			' Image distance from the lens equation; only valid for g greater than b.
 			fb = (b * g) / (g - b)
 			desp = fb - b
@@ -194,18 +194,18 @@ Public Class frmBerechnung
 		For i As Integer = 0 To 22
 			'Berechnung
 			Nah = (b ^ 2 * g) / (b ^ 2 + k(i) * fehler * (g - b))
-			' Unlike the single calculation, a negative far limit beyond the hyperfocal distance
-			' is kept as is.
+			' As in the single calculation, a negative far limit beyond the hyperfocal distance
+			' means infinity; the chart leaves such a point out.
 			Fern = (b ^ 2 * g) / (b ^ 2 - k(i) * fehler * (g - b))
-			Tiefe = Fern - Nah
-			h = b * (1 + b) / (k(i) * fehler) / 1000
+			Tiefe = If(Fern < 0, Double.PositiveInfinity, Fern - Nah)
+			h = (b ^ 2 / (k(i) * fehler) + b) / 1000
 
 			'ListView einfüllen
 			Dim Zeile(5) As String
 			Zeile(0) = CStr(k(i))
 			Zeile(1) = FormatNumber(CStr(Nah), 2)
-			Zeile(2) = FormatNumber(CStr(Fern), 2)
-			Zeile(3) = FormatNumber(CStr(Tiefe), 2)
+			Zeile(2) = If(Fern < 0, "unendlich", FormatNumber(CStr(Fern), 2))
+			Zeile(3) = If(Fern < 0, "unendlich", FormatNumber(CStr(Tiefe), 2))
 			Zeile(4) = FormatNumber(CStr(h), 2)
 			Zeile(5) = FormatNumber(CStr(h / 2), 2)
 

@@ -89,7 +89,7 @@ Public Class frmZKreis
             Dim xmlNode As XmlNode
             xmlNode = xmlDoc.DocumentElement
             xmlNode = xmlNode.FirstChild
-            Me.lvFormat.Items.Clear()
+            Me.lvKameratyp.Items.Clear()
             Do Until xmlNode Is Nothing
 
                 'Werte aus der XML- Datei in die Variabeln einlesen

@@ -22,7 +22,7 @@ Public Class BerechnungTests
         Assert.AreEqual("3.389 mm", frm.lblNpkt.Text)
         Assert.AreEqual("9.527 mm", frm.lblFpkt.Text)
         Assert.AreEqual("6.138,1 mm", frm.lblTiefenschaerfe.Text)
-        StringAssert.Contains("beträgt 10,63 m, von 5,31 m", frm.lblHyperfokaledistanz.Text)
+        StringAssert.Contains("beträgt 10,47 m, von 5,23 m", frm.lblHyperfokaledistanz.Text)
         Assert.AreEqual("", frm.lblBlitzEntfernung.Text)
     End Sub
 
@@ -42,7 +42,8 @@ Public Class BerechnungTests
     <Test> Public Sub TableHasOneRowPerFNumber()
         frm.TabControl1.SelectedIndex = 1
         Assert.AreEqual(23, frm.ListView1.Items.Count)
-        Assert.AreEqual(New String() {"8", "3.389,37", "9.527,44", "6.138,07", "10,63", "5,31"}, Row(12))
+        Assert.AreEqual(New String() {"8", "3.389,37", "9.527,44", "6.138,07", "10,47", "5,23"}, Row(12))
+        Assert.AreEqual(New String() {"45", "1.361,29", "unendlich", "unendlich"}, Row(22).Take(4).ToArray(), "beyond the hyperfocal distance")
     End Sub
 
     <Test> Public Sub HeaderClickSortsByTextAndNextClickReverses()
@@ -108,12 +109,16 @@ Public Class BerechnungTests
         Assert.AreEqual("Tiefenschäfetabelle, z = 0,03000", title)
     End Sub
 
-    <Test> Public Sub ChartShowsTheLastTable()
-        frm.TabControl1.SelectedIndex = 1
+    <Test> Public Sub ChartShowsTheCurrentInputs()
         frm.TabControl1.SelectedIndex = 2
         Assert.AreEqual(1, frm.ZG1.GraphPane.CurveList.Count)
         Assert.AreEqual(23, frm.ZG1.GraphPane.CurveList(0).Points.Count)
         Assert.AreEqual(6138.07, frm.ZG1.GraphPane.CurveList(0).Points(12).Y, 0.01)
+        Assert.IsTrue(frm.ZG1.GraphPane.CurveList(0).Points(22).IsInvalid, "infinity is left out")
+        frm.TabControl1.SelectedIndex = 0
+        frm.nviGegenstandsweite.Text = "3000"
+        frm.TabControl1.SelectedIndex = 2
+        Assert.AreEqual(1847.36, frm.ZG1.GraphPane.CurveList(0).Points(12).Y, 0.01, "the new inputs")
     End Sub
 
     Private Function Row(ByVal i As Integer) As String()
