@@ -6,7 +6,7 @@ Public Class frmBerechnung
 	''' 23 f-numbers; the loops over 0 To 22 depend on this length.
 	''' </summary>
 	Dim k() As Double = {1, 1.2, 1.4, 1.7, 2, 2.5, 2.8, 3.5, 4, 4.5, 5.6, 6.7, 8, 9.5, 11, 13, 16, 19, 22, 26, 32, 38, 45}
-	Dim Npkt As New ZedGraph.PointPairList
+	Dim TiefePunkte As New ZedGraph.PointPairList
 
 
 	Private Sub frmBerechnung_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -78,7 +78,7 @@ Public Class frmBerechnung
 				End If
 			Case 2
 				If nviGegenstandsweite.NumValue > 0 And nviBrennweite.NumValue > 0 Then
-					' The table and with it Npkt are computed afresh from the inputs before the chart is drawn.
+					' The table and with it TiefePunkte are computed afresh from the inputs before the chart is drawn.
 					Berechnung()
 					CreateGraph(Me.ZG1)
 				End If
@@ -98,23 +98,21 @@ Public Class frmBerechnung
 		Dim Fern As Double
 		Dim Tiefe As Double
 		Dim F As Double = CDbl(cboBlende.Text)
-		Dim desp As Double
+		Dim Auszug As Double
 		Dim Vergroesserung As Double
 		Dim BlitzDist As Double
-		Dim Blende As Double
-		Dim Exponent As Double
-		Dim VKZ As Double = nviLZ.NumValue
-		Dim Verlaengerung As Double
+		Dim Verlaengerungsfaktor As Double
+		Dim Leitzahl As Double = nviLZ.NumValue
 		Dim OptBlende As Double
-		Dim fehler As Double = My.Settings.z
+		Dim z As Double = My.Settings.z
 
 		' Entfernungseinstellung, Fernpunkt, Auszug usw. berechnen
-		If b > 0 And g > 0 And F > 0 And fehler > 0 Then
+		If b > 0 And g > 0 And F > 0 And z > 0 Then
 			' Near limit by the thin-lens depth-of-field formula, with b, g and z in mm. Example:
 			' b=50, g=5000, F=8, z=0.03 gives F*z*(g-b)=1188, so Nah=12500000/3688≈3389 mm and
 			' Fern=12500000/1312≈9527 mm.
-			Nah = (b ^ 2 * g) / (b ^ 2 + F * fehler * (g - b))
-			Fern = (b ^ 2 * g) / (b ^ 2 - F * fehler * (g - b))
+			Nah = (b ^ 2 * g) / (b ^ 2 + F * z * (g - b))
+			Fern = (b ^ 2 * g) / (b ^ 2 - F * z * (g - b))
 			' A negative denominator means g lies beyond the hyperfocal distance, so the far limit
 			' is at infinity.
 			If Fern < 0 Then
@@ -126,15 +124,15 @@ Public Class frmBerechnung
 			' Hyperfocal distance converted to metres. Example: b=50, F=8, z=0.03 gives
 			' 2500/0.24+50≈10467 mm, shown as 10.47 m. Half of it is shown as the start of the range
 			' that is sharp to infinity.
-			h = (b ^ 2 / (F * fehler) + b) / 1000
+			h = (b ^ 2 / (F * z) + b) / 1000
 			' Image distance from the lens equation; only valid for g greater than b.
 			fb = (b * g) / (g - b)
-			desp = fb - b
+			Auszug = fb - b
 			' Example: b=50, g=5000 gives 50/4950≈0.0101.
 			Vergroesserung = b / (g - b)
 			' Example: z=0.03 and a magnification of 0.0101 give 30/1.0101≈29.7.
-			OptBlende = 1000 * fehler / (Vergroesserung + 1)
-			Exponent = (1 + Vergroesserung) ^ 2
+			OptBlende = 1000 * z / (Vergroesserung + 1)
+			Verlaengerungsfaktor = (1 + Vergroesserung) ^ 2
 
 			' Ausgabe in Formular
 			Me.lblNpkt.Text = FormatNumber(CStr(Nah), 0) + " mm"
@@ -145,7 +143,7 @@ Public Class frmBerechnung
 				Me.lblFpkt.Text = FormatNumber(CStr(Fern), 0) + " mm"
 				Me.lblTiefenschaerfe.Text = FormatNumber(CStr(Tiefe), 1) + " mm"
 			End If
-			Me.lblAuszug.Text = FormatNumber(CStr(desp), 1) + " mm"
+			Me.lblAuszug.Text = FormatNumber(CStr(Auszug), 1) + " mm"
 			Me.lblBildweite.Text = FormatNumber(CStr(fb), 1) + " mm"
 			Me.lblEntfernungseinstellung.Text = FormatNumber(CStr(fb + g), 0) + " mm"
 			Me.lblHyperfokaledistanz.Text = "● Die Hyperfokale-Distanz beträgt " + _
@@ -156,7 +154,7 @@ Public Class frmBerechnung
 										"(Verhätnis von der Bildgöße zur Gegenstandsgröße)"
 			Me.lblOptBlende.Text = "● Optimale Blende " + FormatNumber(CStr(OptBlende), 1) + " (nicht größer)"
 			Me.lblVerlaengerungsfaktor.Text = "● Der Verlängerungsfaktor für die Belichtungskorrektur beträgt " + _
-											   FormatNumber(CStr(Exponent), 2)
+											   FormatNumber(CStr(Verlaengerungsfaktor), 2)
 			' Mono maps a label that first gets its text here below PicBox, although it comes
 			' before it in the z-order; BringToFront puts it on top of the picture on the screen.
 			For Each lbl As Label In New Label() {lblNpkt, lblFpkt, lblTiefenschaerfe, lblAuszug, lblBildweite, lblEntfernungseinstellung}
@@ -165,11 +163,11 @@ Public Class frmBerechnung
 		End If
 
 		'Blitz-Leitzahl
-		If VKZ > 0 Then
+		If Leitzahl > 0 Then
 			' This runs outside the block above, so Vergroesserung is still 0 when that block was
 			' skipped. Example: guide number 20, F=8, magnification 0.0101 gives 20000/8.08≈2475
 			' mm.
-			BlitzDist = (VKZ * 1000) / (F * (Vergroesserung / 1 + 1))
+			BlitzDist = (Leitzahl * 1000) / (F * (Vergroesserung / 1 + 1))
 			lblBlitzEntfernung.Text = "● Die Entfernung der Blitzleuchte beträgt " + _
 									FormatNumber(CStr(BlitzDist), 0) + " mm"
 		Else
@@ -185,20 +183,20 @@ Public Class frmBerechnung
 		Dim Nah As Double
 		Dim Fern As Double
 		Dim Tiefe As Double
-		Dim fehler As Double = My.Settings.z
+		Dim z As Double = My.Settings.z
 
 		Me.ListView1.Items.Clear()
 		' Cleared together with the list so the table and the chart always show the same run.
-		Npkt.Clear()
+		TiefePunkte.Clear()
 
 		For i As Integer = 0 To 22
 			'Berechnung
-			Nah = (b ^ 2 * g) / (b ^ 2 + k(i) * fehler * (g - b))
+			Nah = (b ^ 2 * g) / (b ^ 2 + k(i) * z * (g - b))
 			' As in the single calculation, a negative far limit beyond the hyperfocal distance
 			' means infinity; the chart leaves such a point out.
-			Fern = (b ^ 2 * g) / (b ^ 2 - k(i) * fehler * (g - b))
+			Fern = (b ^ 2 * g) / (b ^ 2 - k(i) * z * (g - b))
 			Tiefe = If(Fern < 0, Double.PositiveInfinity, Fern - Nah)
-			h = (b ^ 2 / (k(i) * fehler) + b) / 1000
+			h = (b ^ 2 / (k(i) * z) + b) / 1000
 
 			'ListView einfüllen
 			Dim Zeile(5) As String
@@ -213,7 +211,7 @@ Public Class frmBerechnung
 			Me.ListView1.Items.Add(LvI)
 			
 			'PointPair Füllen
-			Npkt.Add(k(i), Tiefe)
+			TiefePunkte.Add(k(i), Tiefe)
 
 		Next
 		' Each column as wide as its widest header or cell text, the last one to the rest of the view.
@@ -227,9 +225,9 @@ Public Class frmBerechnung
 	'Druck-Start
 	Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 		' Druck
-		Dim LLAP As clsListviewPrint
+		Dim LvPrint As clsListviewPrint
 
-		LLAP = New clsListviewPrint(Me.ListView1, _
+		LvPrint = New clsListviewPrint(Me.ListView1, _
 							  "Tiefenschäfetabelle, z = " + _
 							  FormatNumber(CStr(My.Settings.z), 5))
 
@@ -251,7 +249,7 @@ Public Class frmBerechnung
 			End With
 			System.Windows.Forms.Application.DoEvents()
 
-			With LLAP
+			With LvPrint
 				.Copies = PrnStartFrm.Copies
 				.Preview = PrnStartFrm.Preview
 				.PrinterName = PrnStartFrm.PrinterName
@@ -320,7 +318,7 @@ Public Class frmBerechnung
 		myPane.YAxis.Title.Text = "Tiefenschärfe in mm"
 
 		'Make the curve
-		Dim myCurve As ZedGraph.LineItem = myPane.AddCurve("Tiefenschärfe", Npkt, _
+		Dim myCurve As ZedGraph.LineItem = myPane.AddCurve("Tiefenschärfe", TiefePunkte, _
 			Color.Red, ZedGraph.SymbolType.Diamond)
 		myCurve.Symbol.Fill = New ZedGraph.Fill(Color.Black)
 
