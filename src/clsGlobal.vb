@@ -71,15 +71,14 @@ Public Class clsGlobal
 
     Public Shared Function Dbl2Int(ByVal value As Double) As Integer
         ' Plain CInt rounds halves to even (2.5 to 2); this gives 3.
-        Dim helpvalue As Integer = CInt(RoundCommercial(value, 0))
-        Return helpvalue
+        Return CInt(RoundCommercial(value, 0))
     End Function
     Public Shared Function GB(ByVal value As Double) As Double
-        Return CDbl(value * Math.PI / 180)
+        Return value * Math.PI / 180
     End Function
 
     Public Shared Function BG(ByVal value As Double) As Double
-        Return CDbl(value * 180 / Math.PI)
+        Return value * 180 / Math.PI
     End Function
     Public Shared Function Binary2Decimal(ByVal Bin As String) As Integer
         Dim i As Integer, Zahl As Integer

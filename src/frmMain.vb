@@ -1,6 +1,6 @@
 Public Class frmMain
 
-    Private Sub frmMDI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both stored values must be above zero before a calculation is allowed; zero or a
         ' negative value in either keeps the calculation entry disabled.
         If My.Settings.z > 0 And My.Settings.d > 0 Then
@@ -20,7 +20,6 @@ Public Class frmMain
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim formulararray As Integer = Me.MdiChildren.Length
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next

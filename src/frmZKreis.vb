@@ -62,9 +62,7 @@ Public Class frmZKreis
         Else
 
             ' When the file is missing, the list is left as the caller left it.
-            Dim selection As Integer
-
-            selection = MessageBox.Show(s, "Die Datei wurde nicht gefunden.", _
+            MessageBox.Show(s, "Die Datei wurde nicht gefunden.", _
             MessageBoxButtons.OK, MessageBoxIcon.Exclamation, _
             MessageBoxDefaultButton.Button1)
 
@@ -105,9 +103,7 @@ Public Class frmZKreis
 
         Else
 
-            Dim selection As Integer
-
-            selection = MessageBox.Show(s, "Die Datei wurde nicht gefunden.", _
+            MessageBox.Show(s, "Die Datei wurde nicht gefunden.", _
             MessageBoxButtons.OK, MessageBoxIcon.Exclamation, _
             MessageBoxDefaultButton.Button1)
 
@@ -278,8 +274,8 @@ Public Class frmZKreis
     Private Sub ButtonSpeichernAktivieren()
 
         'Berechnung
-        Dim Hoehe As Double = CDbl(nviH.NumValue)
-        Dim Breite As Double = CDbl(nviB.NumValue)
+        Dim Hoehe As Double = nviH.NumValue
+        Dim Breite As Double = nviB.NumValue
 
         'Aktivieren des "Speichern"- Schalters
         If Hoehe > 0 And Breite > 0 Then
